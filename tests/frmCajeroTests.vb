@@ -50,4 +50,29 @@ Public Class frmCajeroTests
         Assert.Equal(cierra, form.IsDisposed)
         form.Dispose()
     End Sub
+
+    ' Needs the CUPS-PDF printer of stubs/printer.sh, which writes each job to ~/PDF.
+    <Fact>
+    Public Sub Imprimir_PrintsTheRowsToThePdfPrinter()
+        Dim salida = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim inicio = DateTime.Now
+        Dim form = Abrir()
+        form.Controls("txtCantidad").Text = "275"
+        Pulsar(form, "btnProcesar")
+        Pulsar(form, "Button1")
+        form.Dispose()
+        Dim texto = ""
+        Dim limite = DateTime.Now.AddSeconds(60)
+        Do Until texto.Contains("275 2 1 1 0 1") OrElse DateTime.Now > limite
+            Threading.Thread.Sleep(500)
+            If Not IO.Directory.Exists(salida) Then Continue Do
+            For Each pdf In IO.Directory.GetFiles(salida, "*.pdf").Where(Function(f) IO.File.GetLastWriteTime(f) > inicio)
+                Dim pdftotext = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                texto = Text.RegularExpressions.Regex.Replace(pdftotext.StandardOutput.ReadToEnd(), "\s+", " ")
+                pdftotext.WaitForExit()
+            Next
+        Loop
+        Assert.Contains("Cantidad Billetes de 100", texto)
+        Assert.Contains("275 2 1 1 0 1", texto)
+    End Sub
 End Class
