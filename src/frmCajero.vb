@@ -17,9 +17,14 @@ Public Class frmCajero
     Private Sub btnProcesar_Click(sender As Object, e As EventArgs) Handles btnProcesar.Click
         Dim cantidad As Integer
         Dim b100, b50, b20, b10, b5, m2, m1 As Object
-        ' The text must hold a whole number, because it is converted implicitly; empty or
-        ' non-numeric text throws here.
-        cantidad = txtCantidad.Text
+        ' The text is converted implicitly; empty, non-numeric or too large text is refused
+        ' with a message and adds no row.
+        Try
+            cantidad = txtCantidad.Text
+        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is OverflowException
+            MessageBox.Show("Introduzca una cantidad válida.", "Procesar", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End Try
         ' Greedy split: each count is taken from what the larger notes leave over, so 188 gives
         ' one of every note and coin (100+50+20+10+5+2+1).
         b100 = (cantidad \ 100)

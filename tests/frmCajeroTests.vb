@@ -12,6 +12,16 @@ Public Class frmCajeroTests
         CType(form.Controls(boton), Button).PerformClick()
     End Sub
 
+    ' A question or dialog is a form of its own while it waits; the timer answers it.
+    Private Shared Sub Responder(respuesta As DialogResult)
+        Dim reloj As New Timer With {.Interval = 200}
+        AddHandler reloj.Tick, Sub()
+                                   Dim pregunta = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) TypeOf f IsNot frmCajero)
+                                   If pregunta IsNot Nothing Then reloj.Stop() : pregunta.DialogResult = respuesta
+                               End Sub
+        reloj.Start()
+    End Sub
+
     <Fact>
     Public Sub Procesar_AddsTheSplitRowAndClearsTheBox()
         Dim form = Abrir()
@@ -21,6 +31,13 @@ Public Class frmCajeroTests
         Assert.Equal({"275", "2", "1", "1", "0", "1", "0", "0"}, fila.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
         Assert.Equal("", form.Controls("txtCantidad").Text)
         Assert.True(form.Controls("txtCantidad").Focused)
+        ' Empty or non-numeric text is refused with a message and adds no row.
+        For Each texto In {"", "abc"}
+            form.Controls("txtCantidad").Text = texto
+            Responder(DialogResult.OK)
+            Pulsar(form, "btnProcesar")
+        Next
+        Assert.Equal(1, CType(form.Controls("lvCantidad"), ListView).Items.Count)
         form.Dispose()
     End Sub
 
@@ -39,13 +56,7 @@ Public Class frmCajeroTests
     <InlineData(DialogResult.No, False)>
     Public Sub Salir_ClosesOnlyOnYes(respuesta As DialogResult, cierra As Boolean)
         Dim form = Abrir()
-        ' The question is a form of its own while it waits; the timer answers it.
-        Dim reloj As New Timer With {.Interval = 200}
-        AddHandler reloj.Tick, Sub()
-                                   Dim pregunta = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) TypeOf f IsNot frmCajero)
-                                   If pregunta IsNot Nothing Then reloj.Stop() : pregunta.DialogResult = respuesta
-                               End Sub
-        reloj.Start()
+        Responder(respuesta)
         Pulsar(form, "btnSalir")
         Assert.Equal(cierra, form.IsDisposed)
         form.Dispose()
