@@ -54,7 +54,7 @@ Public Class frmCajero
         PrintDocument1.PrinterSettings = PrintDialog1.PrinterSettings
         With PrintDocument1
             .PrinterSettings.DefaultPageSettings.Landscape = False
-            .Print()
+            If PrintDialog1.ShowDialog() = DialogResult.OK Then .Print()
         End With
     End Sub
 

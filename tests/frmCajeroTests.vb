@@ -70,6 +70,7 @@ Public Class frmCajeroTests
         Dim form = Abrir()
         form.Controls("txtCantidad").Text = "275"
         Pulsar(form, "btnProcesar")
+        Responder(DialogResult.OK)
         Pulsar(form, "Button1")
         form.Dispose()
         Dim texto = ""
