@@ -1,6 +1,9 @@
 Imports System.Drawing.Printing
 Public Class frmCajero
 
+    ' Next row to print: a page that fills up leaves the rows after it to the next page.
+    Private filaSiguiente As Integer
+
     Private Sub btnSalir_Click(sender As Object, e As EventArgs) Handles btnSalir.Click
         ' The form closes only on Yes.
         Dim registro As DialogResult = MessageBox.Show("Está seguro de salir? ", "salir", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
@@ -72,8 +75,9 @@ Public Class frmCajero
 
         y = 100
         ' Subitem indices 0 to 7 depend on the order in which btnProcesar adds them. Rows start
-        ' below the header line at 60 and are 25 units apart.
+        ' below the header line at 60 and are 25 units apart, down to the bottom margin.
         For Each itm As ListViewItem In lvCantidad.Items
+            If itm.Index < filaSiguiente Then Continue For
             e.Graphics.DrawString(itm.SubItems(0).Text, New Font("Calibri", 10), Brushes.Black, 20, y)
             e.Graphics.DrawString(itm.SubItems(1).Text, New Font("Calibri", 10), Brushes.Black, 100, y)
             e.Graphics.DrawString(itm.SubItems(2).Text, New Font("Calibri", 10), Brushes.Black, 200, y)
@@ -83,6 +87,12 @@ Public Class frmCajero
             e.Graphics.DrawString(itm.SubItems(6).Text, New Font("Calibri", 10), Brushes.Black, 600, y)
             e.Graphics.DrawString(itm.SubItems(7).Text, New Font("Calibri", 10), Brushes.Black, 700, y)
             y += 25
+            If y > e.MarginBounds.Bottom - 25 AndAlso itm.Index < lvCantidad.Items.Count - 1 Then
+                filaSiguiente = itm.Index + 1
+                e.HasMorePages = True
+                Exit Sub
+            End If
         Next
+        filaSiguiente = 0
     End Sub
 End Class
