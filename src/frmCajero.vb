@@ -6,8 +6,8 @@ Public Class frmCajero
 
     Private Sub btnSalir_Click(sender As Object, e As EventArgs) Handles btnSalir.Click
         ' The form closes only on Yes.
-        Dim registro As DialogResult = MessageBox.Show("Está seguro de salir? ", "salir", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
-        If (registro = DialogResult.Yes) Then
+        Dim respuesta As DialogResult = MessageBox.Show("Está seguro de salir? ", "salir", MessageBoxButtons.YesNo, MessageBoxIcon.Error)
+        If (respuesta = DialogResult.Yes) Then
             Me.Close() ' para sglir del programa 
         End If
     End Sub
